@@ -3,10 +3,9 @@ Public Class Form1
     Private currentFile As String
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Parametri = Command()
-        If Parametri <> "" Then
-            ' Command() returns the raw argument string. This assumes it is one path wrapped in
-            ' double quotes and strips the first and last character, so "C:\doc.rtf" in quotes
-            ' becomes C:\doc.rtf. An argument shorter than two characters makes Substring throw.
+        If Parametri.Length > 1 AndAlso Parametri.StartsWith("""") AndAlso Parametri.EndsWith("""") Then
+            ' Command() returns the raw argument string. A path wrapped in double quotes, as the
+            ' shell passes one that holds a space, loses them; a plain path is kept as it is.
             Parametri = Parametri.Substring(1, Parametri.Length - 2)
         End If
         Apri()
@@ -175,9 +174,6 @@ Public Class Form1
 
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
-        ' This is cleared first, so the closing prompt no longer fires once a save has been
-        ' requested.
-        boolModified = False
         If currentfile = "" Then
             Button1_Click(Me, e)
         Else
@@ -196,8 +192,10 @@ Public Class Form1
                     f = Nothing
                     RichTextBoxPrintCtrl1.SelectionStart = 0
                     RichTextBoxPrintCtrl1.SelectionLength = 0
-                    RichTextBoxPrintCtrl1.Modified = False
             End Select
+            ' Both dirty flags are cleared once the file is written, whatever its format.
+            RichTextBoxPrintCtrl1.Modified = False
+            boolModified = False
             Me.Text = "JalnoVia - " & currentFile.ToString
         End If
     End Sub
@@ -234,6 +232,7 @@ Public Class Form1
         End Select
         currentFile = SaveFileDialog1.FileName
         RichTextBoxPrintCtrl1.Modified = False
+        boolModified = False
         Me.Text = "JalnoVia - " & currentFile.ToString
     End Sub
 
