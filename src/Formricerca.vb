@@ -10,8 +10,11 @@ Public Class Formricerca
             trovato = editor.Find(TextBox1.Text, inizio, RichTextBoxFinds.None)
         End If
         If trovato >= 0 Then
+            ' Find returns the index without selecting, and the editor shows its selection only
+            ' while it has the focus.
             editor.Select(trovato, TextBox1.Text.Length)
             editor.ScrollToCaret()
+            editor.Focus()
         Else
             MessageBox.Show("Nessun'altra occorrenza di """ & TextBox1.Text & """ trovata.", "Trova", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
