@@ -30,6 +30,9 @@ Public Class RigaDiComandoTests
 
     ' Returns the title, whether the first character is bold, and the text.
     Private Function Avvia(argomenti As String, Optional salva As String = Nothing) As String()
+        ' This connects the test host to the display, so that Xvfb, which resets when its last
+        ' client leaves, stays up between the editors started here.
+        Application.DoEvents()
         Dim info As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "JalnoVia.Tests.exe") & """ " & argomenti) With {.UseShellExecute = False, .RedirectStandardOutput = True}
         If salva IsNot Nothing Then info.EnvironmentVariables("SALVA") = salva
         Using processo As Process = Process.Start(info)
