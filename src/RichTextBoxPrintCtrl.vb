@@ -13,8 +13,8 @@ Namespace Global.ClassLibrary1.RichTextBoxPrintCtrl
         ''' </summary>
         Public Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As System.Drawing.Printing.PrintPageEventArgs) As Integer
             Dim testo As String = Me.Text
-            ' Mono's printer graphics takes Display units for points, so the page is drawn in points,
-            ' which every printer and preview maps alike; the margins come in hundredths of an inch.
+            ' The page is drawn in points: Mono's printer graphics takes a Display unit for a point,
+            ' where Windows takes a hundredth of an inch. The margins come in hundredths of an inch.
             e.Graphics.PageUnit = GraphicsUnit.Point
             Dim area As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
             Dim altezzaRiga As Single = Me.Font.GetHeight(e.Graphics)
