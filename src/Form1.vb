@@ -94,17 +94,19 @@ Public Class Form1
 
             i = MessageBox.Show("Il documento non è stato salvato. Desideri salvarlo?", "Documento non salvato", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If i = DialogResult.Yes Then
-                ' Yes saves through the Save handler, which shows Save As when no file is set. The
-                ' form closes after either answer.
+                ' Yes saves through the Save handler, which shows Save As when no file is set. A
+                ' Save As that is cancelled writes nothing, so the form stays open.
                 Button16_Click(Me, e)
+                If boolModified Then e.Cancel = True
             End If
         End If
 
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        FontDialog1.ShowDialog()
-        RichTextBoxPrintCtrl1.SelectionFont = FontDialog1.Font
+        If FontDialog1.ShowDialog() = DialogResult.OK Then
+            RichTextBoxPrintCtrl1.SelectionFont = FontDialog1.Font
+        End If
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -316,13 +318,15 @@ Public Class Form1
             Dim image As Image
             image = Image.FromFile(CStr(OpenFileDialog1.FileName))
             ' The image is inserted by pasting it as a bitmap through the system clipboard, which
-            ' replaces whatever the clipboard held.
-            Clipboard.SetDataObject(image)
+            ' replaces whatever the clipboard held. The clipboard keeps its own copy, so the image
+            ' and its file are released after the paste.
+            Clipboard.SetDataObject(image, True)
             Dim format As DataFormats.Format
             format = DataFormats.GetFormat(DataFormats.Bitmap)
             If RichTextBoxPrintCtrl1.CanPaste(format) Then
                 RichTextBoxPrintCtrl1.Paste(format)
             End If
+            image.Dispose()
         Catch ex As Exception
             ' Image.FromFile throws for files it cannot read as an image. Any failure in this
             ' block shows this one message.

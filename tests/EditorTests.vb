@@ -124,6 +124,10 @@ Public Class EditorTests
         ' A cancelled Save As writes nothing, so closing still asks; Yes then saves.
         Rispondi(Premi("Cancel"))
         secondo.Button16.PerformClick()
+        ' Yes, then a cancelled Save As, keeps the form and its text.
+        Rispondi(Premi("Yes"), Premi("Cancel"))
+        secondo.Close()
+        Assert.False(secondo.IsDisposed)
         titoli = Rispondi(Premi("Yes"), Scegli(Percorso("salvato.txt"), "Save"))
         secondo.Close()
         Assert.Equal({"Documento non salvato", "Salva file"}, titoli)
