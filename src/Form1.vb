@@ -34,7 +34,7 @@ Public Class Form1
         End If
         ' The path is kept even when the file does not exist. A later save then writes to it, and
         ' an empty path sends that save to Save As.
-        currentfile = Parametri
+        currentFile = Parametri
         ' Loading text raises TextChanged, which sets boolModified. Both dirty flags are cleared
         ' only after the load, so an untouched document does not prompt on close.
         RichTextBoxPrintCtrl1.Modified = False
@@ -83,7 +83,7 @@ Public Class Form1
     ''' This is set by any TextChanged and read only when closing. New and Open check the control's
     ''' own Modified flag instead.
     ''' </summary>
-    Private BoolModified As Boolean = False
+    Private boolModified As Boolean = False
     Private Sub RichTextBoxPrintCtrl1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBoxPrintCtrl1.TextChanged
         boolModified = True
     End Sub
@@ -170,13 +170,13 @@ Public Class Form1
             RichTextBoxPrintCtrl1.Clear()
         End If
         ' An empty current file sends the next Save to Save As.
-        currentfile = ""
+        currentFile = ""
         Me.Text = "Nuovo documento - JalnoVia"
     End Sub
 
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
-        If currentfile = "" Then
+        If currentFile = "" Then
             Button1_Click(Me, e)
         Else
             Dim estensione As String
@@ -304,7 +304,7 @@ Public Class Form1
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         ' Clearing the name means an empty FileName after ShowDialog shows that the dialog was
         ' cancelled.
-        OpenFileDialog1.filename = ""
+        OpenFileDialog1.FileName = ""
         OpenFileDialog1.Title = "Inserisci immagine"
         OpenFileDialog1.DefaultExt = "rtf"
         OpenFileDialog1.Filter = "Tutti i file|*.*|Bitmap|*.bmp|JPEG|*.jpg|GIF|*.gif|PNG|*.png"
