@@ -38,7 +38,7 @@ Public Class Form1
         ' Loading text raises TextChanged, which sets boolModified. Both dirty flags are cleared
         ' only after the load, so an untouched document does not prompt on close.
         RichTextBoxPrintCtrl1.Modified = False
-        Me.Text = "JalnoVia - " & currentFile.ToString
+        Me.Text = "JalnoVia - " & currentFile
         boolModified = False
     End Sub
 
@@ -198,7 +198,7 @@ Public Class Form1
             ' Both dirty flags are cleared once the file is written, whatever its format.
             RichTextBoxPrintCtrl1.Modified = False
             boolModified = False
-            Me.Text = "JalnoVia - " & currentFile.ToString
+            Me.Text = "JalnoVia - " & currentFile
         End If
     End Sub
 
@@ -235,7 +235,7 @@ Public Class Form1
         currentFile = SaveFileDialog1.FileName
         RichTextBoxPrintCtrl1.Modified = False
         boolModified = False
-        Me.Text = "JalnoVia - " & currentFile.ToString
+        Me.Text = "JalnoVia - " & currentFile
     End Sub
 
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
@@ -282,7 +282,7 @@ Public Class Form1
         End Select
         currentFile = OpenFileDialog1.FileName
         RichTextBoxPrintCtrl1.Modified = False
-        Me.Text = "JalnoVia - " & currentFile.ToString
+        Me.Text = "JalnoVia - " & currentFile
         ' Reading the file raised TextChanged, so the closing flag is cleared after the load.
         boolModified = False
     End Sub
@@ -294,11 +294,11 @@ Public Class Form1
 
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         ' SelectionIndent is in pixels, and each click moves the indent by 40.
-        RichTextBoxPrintCtrl1.SelectionIndent = CInt(RichTextBoxPrintCtrl1.SelectionIndent - 40)
+        RichTextBoxPrintCtrl1.SelectionIndent = RichTextBoxPrintCtrl1.SelectionIndent - 40
     End Sub
 
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
-        RichTextBoxPrintCtrl1.SelectionIndent = CInt(RichTextBoxPrintCtrl1.SelectionIndent + 40)
+        RichTextBoxPrintCtrl1.SelectionIndent = RichTextBoxPrintCtrl1.SelectionIndent + 40
     End Sub
 
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
@@ -316,7 +316,7 @@ Public Class Form1
 
         Try
             Dim image As Image
-            image = Image.FromFile(CStr(OpenFileDialog1.FileName))
+            image = Image.FromFile(OpenFileDialog1.FileName)
             ' The image is inserted by pasting it as a bitmap through the system clipboard, which
             ' replaces whatever the clipboard held. The clipboard keeps its own copy, so the image
             ' and its file are released after the paste.
